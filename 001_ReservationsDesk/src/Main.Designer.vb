@@ -254,7 +254,7 @@ Partial Class Main
         '
         'DateTimeCheckin
         '
-        Me.DateTimeCheckin.CustomFormat = ""
+        Me.DateTimeCheckin.CustomFormat = "yyyy-MM-dd"
         Me.DateTimeCheckin.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DateTimeCheckin.Location = New System.Drawing.Point(168, 76)
         Me.DateTimeCheckin.Name = "DateTimeCheckin"
