@@ -14,7 +14,7 @@ Partial Public Class Main
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
-        xmlDoc = New XmlDataDocument()
+        xmlDoc = New XmlDocument()
         ' With no resolver, loading never fetches external DTDs or entities named in the file.
         xmlDoc.XmlResolver = Nothing
     End Sub
@@ -137,6 +137,7 @@ Partial Public Class Main
             ' Hotel ids are listed in document order, and the first is preselected so a search
             ' always has a hotel.
             hotels = nav.Select("/register/hotel/@id")
+            ComboHotel.Items.Clear()
             While hotels.MoveNext()
                 ComboHotel.Items.Add(hotels.Current.Value)
             End While
@@ -186,5 +187,9 @@ Partial Public Class Main
 
     Private Sub ListBoxGuests_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxGuests.Click
         DisplayGuestInfo(CStr(ListBoxGuests.SelectedItem))
+    End Sub
+
+    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        Me.Close()
     End Sub
 End Class
