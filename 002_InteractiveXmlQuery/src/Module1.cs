@@ -27,12 +27,19 @@ namespace InteractiveXmlQuery
 					Console.WriteLine("To exit, type 'EXIT' and hit ENTER...");
 					Console.WriteLine();
 					strQuery = PromptForQuery();
-					XPathNodeIterator iter = rootNav.Select(strQuery);
-					while (iter.MoveNext()) {
-						var currentNode = iter.Current;
-						Console.WriteLine("Node Type: " + currentNode.NodeType.ToString());
-						Console.WriteLine(currentNode.Name + ": " + currentNode.Value);
-						Console.WriteLine();
+					try
+					{
+						XPathNodeIterator iter = rootNav.Select(strQuery);
+						while (iter.MoveNext()) {
+							var currentNode = iter.Current;
+							Console.WriteLine("Node Type: " + currentNode.NodeType.ToString());
+							Console.WriteLine(currentNode.Name + ": " + currentNode.Value);
+							Console.WriteLine();
+						}
+					}
+					catch (XPathException ex)
+					{
+						Console.WriteLine("An error occurred: " + ex.Message);
 					}
 					Console.WriteLine();
 					Console.WriteLine();
@@ -48,7 +55,7 @@ namespace InteractiveXmlQuery
 			string tmpResponse;
 			Console.WriteLine("Type a valid XPath expression, then hit ENTER:");
 			tmpResponse = Console.ReadLine();
-			if (Strings.Trim(tmpResponse) == "EXIT")
+			if (tmpResponse == null || Strings.Trim(tmpResponse) == "EXIT")
 			{
 				boolContinue = false;
 			}

@@ -7,7 +7,7 @@ namespace InteractiveXmlQuery
 	public class Module1Tests
 	{
 		[Fact]
-		public void AnswersTypedQueriesUntilExit()
+		public void AnswersTypedQueriesUntilExitAndAsksAgainAfterABadOne()
 		{
 			string path = Path.GetTempFileName();
 			File.WriteAllText(path, "<hotels><hotel id=\"h1\"><name>Park Lodge</name></hotel></hotels>");
@@ -16,7 +16,7 @@ namespace InteractiveXmlQuery
 			var output = new StringWriter();
 			try
 			{
-				Console.SetIn(new StringReader(path + "\n/hotels/hotel/name\n//@id\nEXIT\n"));
+				Console.SetIn(new StringReader(path + "\n/hotels/hotel[\n/hotels/hotel/name\n//@id\nEXIT\n"));
 				Console.SetOut(output);
 				Module1.Main();
 			}
@@ -27,6 +27,7 @@ namespace InteractiveXmlQuery
 				File.Delete(path);
 			}
 			string text = output.ToString();
+			Assert.Contains("An error occurred: ", text);
 			Assert.Contains("Node Type: Element" + Environment.NewLine + "name: Park Lodge", text);
 			Assert.Contains("Node Type: Attribute" + Environment.NewLine + "id: h1", text);
 		}
