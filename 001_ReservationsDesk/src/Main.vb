@@ -123,7 +123,7 @@ Partial Public Class Main
         Try
             iterator.Current.MoveToFirstAttribute()
             ReturnGuestID = iterator.Current.Value
-            iterator.Current.MoveToPrevious()
+            iterator.Current.MoveToParent()
         Catch ex As Exception
             MsgBox("An error occurred while retrieving the id attribute of the guest element." + vbCrLf + vbCrLf + "Error: " + ex.Message)
         End Try
