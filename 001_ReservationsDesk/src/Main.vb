@@ -24,9 +24,9 @@ Partial Public Class Main
         OpenFileDialog1.AddExtension = True
         OpenFileDialog1.DefaultExt = ".xml"
         OpenFileDialog1.Filter = "Reservation files (*.xml)|*.xml"
-        OpenFileDialog1.InitialDirectory = System.Reflection.Assembly.GetExecutingAssembly.Location
+        OpenFileDialog1.InitialDirectory = Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
 
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         resFile = OpenFileDialog1.FileName
         ' An empty name means no file was chosen, so the search controls stay as they are.
         If resFile = "" Then
