@@ -21,7 +21,7 @@ namespace InteractiveXmlQuery
 				Console.WriteLine("Enter the full path and file name of the target XML document:");
 				strDoc = Console.ReadLine();
 				myDoc.Load(strDoc);
-				XPathNavigator rootNav = (XPathNavigator)myDoc.CreateNavigator();
+				XPathNavigator rootNav = myDoc.CreateNavigator();
 				boolContinue = true;
 				while (boolContinue) {
 					Console.WriteLine("To exit, type 'EXIT' and hit ENTER...");
