@@ -51,7 +51,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub TextBox3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxRoomNbr.TextChanged
+    Private Sub TextBoxRoomNbr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxRoomNbr.TextChanged
 
     End Sub
 
