@@ -71,7 +71,6 @@ Partial Public Class Main
             Dim query, date_start As String
             Dim name_arr As String()
             Dim guest_first_name, guest_last_name, return_value As String
-            Dim dummy As XmlDocumentFragment
             Dim guests As XPathNodeIterator
             Dim nav As XPathNavigator
             nav = xmlDoc.CreateNavigator()
@@ -157,7 +156,7 @@ Partial Public Class Main
     Public Sub DisplayGuestInfo(ByVal id As String)
         Try
             Dim nav As XPathNavigator
-            Dim guest, guests As XPathNodeIterator
+            Dim guests As XPathNodeIterator
             nav = xmlDoc.CreateNavigator()
             ' Matches across all hotels, and only the first guest with this id is shown.
             guests = nav.Select("/register/hotel/guests/guest[@id = """ + id + """]")
